@@ -21,7 +21,6 @@ Public Class Form1
             SerialPort1.BaudRate = 9600
             SerialPort1.StopBits = IO.Ports.StopBits.One
             SerialPort1.Parity = IO.Ports.Parity.None
-            SerialPort1.ReceivedBytesThreshold = 256
             SerialPort1.RtsEnable = False
             SerialPort1.Handshake = IO.Ports.Handshake.XOnXOff
             SerialPort1.NewLine = vbCrLf
