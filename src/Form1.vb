@@ -40,12 +40,14 @@ Public Class Form1
                         ComboBox1.Items.Add("COM" & CStr(i))
                     End If
                     SerialPort1.ReadExisting()
-                    SerialPort1.Close()
                 Catch ex As System.IO.IOException
                 Catch ex As UnauthorizedAccessException
                     MessageBox.Show("「COM" & CStr(i) & "」ポートが他のソフトウェアで使用中の可能性があります。")
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString)
+                Finally
+                    ' A port that does not answer is closed too, so the next PortName can be set.
+                    SerialPort1.Close()
                 End Try
             Next
             If ComboBox1.Items.Count > 0 Then
@@ -65,8 +67,13 @@ Public Class Form1
         Else
             If SerialPort1.IsOpen = False Then
                 ' This reuses the line settings made in PortSearch.
-                SerialPort1.PortName = ComboBox1.Text
-                SerialPort1.Open()
+                Try
+                    SerialPort1.PortName = ComboBox1.Text
+                    SerialPort1.Open()
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+                    Exit Sub
+                End Try
                 Button1.Enabled = False
                 Button2.Enabled = True
                 Button3.Enabled = False
@@ -107,58 +114,64 @@ Public Class Form1
         'GM4200 Command Ref Manual P.53参照
         '###################################
 
-        SerialPort1.Write("X?" & vbCrLf)
-        '一行目エコーバックのみは読み飛ばし
-        ans = SerialPort1.ReadLine
+        Try
+            SerialPort1.Write("X?" & vbCrLf)
+            '一行目エコーバックのみは読み飛ばし
+            ans = SerialPort1.ReadLine
 
-        ans = SerialPort1.ReadLine '２行目のアンサーバック読み込み
+            ans = SerialPort1.ReadLine '２行目のアンサーバック読み込み
 
-        Dim bits As String
-        ' Only a reply that starts with a space is parsed. Otherwise the lamps keep their previous
-        ' state.
-        If ans(0) = " " Then '空白なら２行目アンサーバックあり
-            ' The first space-separated token after the first three characters is an 8-character
-            ' bit string, MSB first. For example, "00000101" turns X00 and X02 on and the rest
-            ' off. The token needs at least 8 characters.
-            bits = ans.Substring(3).Split(" ")(0)
-            Dim tmpLBL As Label
-            For i As Integer = 0 To 7
-                ' Labels are found by name, and the lookup ignores case, so "lbl_x0" matches
-                ' lbl_X00. Renaming a label makes TryCast return Nothing.
-                tmpLBL = TryCast(Controls("lbl_x0" & i), Label)
-                '前から数えるとMSB→LSB→ 7(0は7) ～ 0(0は7)なので"7 - i"
-                If bits(7 - i) = "1" Then 'Xアドレス
-                    ' ImageList1 indices 2 and 3 are the on and off images. The Y checkboxes use 0
-                    ' and 1.
-                    tmpLBL.ImageIndex = 2
-                Else
-                    tmpLBL.ImageIndex = 3
-                End If
-            Next
-            ' This drops what is left of the X? reply so it is not read as the Y? echo.
-            SerialPort1.ReadExisting()
-        End If
+            Dim bits As String
+            ' Only a reply that starts with a space is parsed. Otherwise the lamps keep their previous
+            ' state.
+            If ans(0) = " " Then '空白なら２行目アンサーバックあり
+                ' The first space-separated token after the first three characters is an 8-character
+                ' bit string, MSB first. For example, "00000101" turns X00 and X02 on and the rest
+                ' off. The token needs at least 8 characters.
+                bits = ans.Substring(3).Split(" ")(0)
+                Dim tmpLBL As Label
+                For i As Integer = 0 To 7
+                    ' Labels are found by name, and the lookup ignores case, so "lbl_x0" matches
+                    ' lbl_X00. Renaming a label makes TryCast return Nothing.
+                    tmpLBL = TryCast(Controls("lbl_x0" & i), Label)
+                    '前から数えるとMSB→LSB→ 7(0は7) ～ 0(0は7)なので"7 - i"
+                    If bits(7 - i) = "1" Then 'Xアドレス
+                        ' ImageList1 indices 2 and 3 are the on and off images. The Y checkboxes use 0
+                        ' and 1.
+                        tmpLBL.ImageIndex = 2
+                    Else
+                        tmpLBL.ImageIndex = 3
+                    End If
+                Next
+                ' This drops what is left of the X? reply so it is not read as the Y? echo.
+                SerialPort1.ReadExisting()
+            End If
 
-        '#############################################
+            '#############################################
 
-        SerialPort1.Write("Y?" & vbCrLf)
-        ans = SerialPort1.ReadLine
-        ans = SerialPort1.ReadLine
+            SerialPort1.Write("Y?" & vbCrLf)
+            ans = SerialPort1.ReadLine
+            ans = SerialPort1.ReadLine
 
-        If ans(0) = " " Then
-            bits = ans.Substring(3).Split(" ")(0)
-            Dim tmpCHK As CheckBox
-            For i As Integer = 0 To 5
-                tmpCHK = TryCast(Controls("chk_y0" & i), CheckBox)
-                ' Y uses the same MSB-first string, but only the low six bits.
-                If bits(7 - i) = "1" Then 'Yアドレス
-                    tmpCHK.ImageIndex = 0
-                Else
-                    tmpCHK.ImageIndex = 1
-                End If
-            Next
-            SerialPort1.ReadExisting()
-        End If
+            If ans(0) = " " Then
+                bits = ans.Substring(3).Split(" ")(0)
+                Dim tmpCHK As CheckBox
+                For i As Integer = 0 To 5
+                    tmpCHK = TryCast(Controls("chk_y0" & i), CheckBox)
+                    ' Y uses the same MSB-first string, but only the low six bits.
+                    If bits(7 - i) = "1" Then 'Yアドレス
+                        tmpCHK.ImageIndex = 0
+                    Else
+                        tmpCHK.ImageIndex = 1
+                    End If
+                Next
+                SerialPort1.ReadExisting()
+            End If
+        Catch ex As TimeoutException
+            ' A reply that does not come in time leaves the lamps as they are. What came of it is
+            ' dropped, and the next tick asks again.
+            SerialPort1.DiscardInBuffer()
+        End Try
 
         '####################################################
     End Sub

@@ -10,6 +10,18 @@ Public Class Form1Tests
         Loop
     End Sub
 
+    ' Closes each message box that shows while it runs.
+    Private Shared Function MessageCloser() As Timer
+        Dim closer As New Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each message In Application.OpenForms.OfType(Of Form)().Where(Function(f) TypeOf f IsNot Form1).ToList()
+                                        message.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Return closer
+    End Function
+
     <Fact>
     Public Sub StartWithNoUnitListsNoPortAndLeavesOnlyPortSearchEnabled()
         Using form As New Form1()
@@ -24,9 +36,11 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ScanListsEveryUnitInOrderAndSelectsTheFirst()
-        Using unit2 As New Unit("COM2"), unit5 As New Unit("COM5"), form As New Form1()
+        Using unit2 As New Unit("COM2"), silent3 As New Unit("COM3", answers:=False), unit5 As New Unit("COM5"),
+              closer As Timer = MessageCloser(), form As New Form1()
             form.Show()
             Assert.Equal({"COM2", "COM5"}, form.ComboBox1.Items.Cast(Of String)())
+            Assert.False(form.SerialPort1.IsOpen)
             Assert.Equal(0, form.ComboBox1.SelectedIndex)
             Assert.True(form.Button1.Enabled)
             Assert.False(form.Button2.Enabled)
@@ -51,6 +65,26 @@ Public Class Form1Tests
                 form.chk_y02.ImageIndex, form.chk_y03.ImageIndex, form.chk_y04.ImageIndex,
                 form.chk_y05.ImageIndex})
             form.Button2.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartAndPollingOutliveAUnitThatIsGoneOrSilent()
+        Using closer As Timer = MessageCloser(), form As New Form1()
+            Using unit As New Unit("COM3")
+                form.Show()
+            End Using
+            form.Button1.PerformClick()
+            Assert.False(form.SerialPort1.IsOpen)
+            Assert.True(form.Button1.Enabled)
+            Assert.False(form.Button2.Enabled)
+            Using silent As New Unit("COM3", answers:=False)
+                form.Button1.PerformClick()
+                Dim polled As Date = Date.Now.AddSeconds(2)
+                WaitFor(Function() Date.Now > polled)
+                Assert.True(form.Timer1.Enabled)
+                form.Button2.PerformClick()
+            End Using
         End Using
     End Sub
 
